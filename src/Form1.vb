@@ -83,7 +83,7 @@ Public Class Form1
 
         ' Predict before correcting, since Kalman_Update reads the predicted angle and P.
         State_Update(CSng(noiseHiVar))
-        Kalman_Update(inputVal)
+        Kalman_Update(noiseHiVar)
         disp = angle
 
         If disp < 0 Then disp = 0

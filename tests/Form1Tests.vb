@@ -114,6 +114,12 @@ Public Class Form1Tests
         Tick(10)
         Assert.InRange(form.sliderKalmanOutput.Value, 399, 401)
         Assert.InRange(form.sliderKalmanDiff.Value, 0, 10)
+
+        ' Corrected by the noisy signal, not the true input, so a bias of 100 shows as error.
+        form.sliderBias.Value = 100
+        Tick(20)
+        Assert.InRange(form.sliderKalmanOutput.Value, 499, 501)
+        Assert.InRange(form.sliderKalmanDiff.Value, 990, 1000)
     End Sub
 
     <Fact>
