@@ -82,7 +82,7 @@ Public Class Form1
         sliderAvgDiff.Value = avgdiff
 
         ' Predict before correcting, since Kalman_Update reads the predicted angle and P.
-        State_Update(CSng(noiseHiVar))
+        State_Update(noiseHiVar)
         Kalman_Update(noiseHiVar)
         disp = angle
 
