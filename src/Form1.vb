@@ -120,12 +120,12 @@ Public Class Form1
         P(1, 1) += Pdot(3) * dt
     End Sub
 
-    Sub Kalman_Update(ByVal actualinput As Single)
+    Sub Kalman_Update(ByVal measurement As Single)
 
         Dim err As Single, E As Single, PCt_0 As Single, PCt_1 As Single
         Dim K_0 As Single, K_1 As Single, y As Single, z As Single
 
-        err = actualinput - angle
+        err = measurement - angle
 
         PCt_0 = 1 * P(0, 0)
         PCt_1 = 1 * P(1, 0)
