@@ -123,7 +123,7 @@ Public Class Form1
     Sub Kalman_Update(ByVal measurement As Single)
 
         Dim err As Single, E As Single, PCt_0 As Single, PCt_1 As Single
-        Dim K_0 As Single, K_1 As Single, y As Single, z As Single
+        Dim K_0 As Single, K_1 As Single, CP_0 As Single, CP_1 As Single
 
         err = measurement - angle
 
@@ -135,13 +135,13 @@ Public Class Form1
         K_1 = PCt_1 / E
 
         ' Captured before P changes, so the four updates below all use the prior values.
-        y = PCt_0
-        z = 1 * P(0, 1)
+        CP_0 = PCt_0
+        CP_1 = 1 * P(0, 1)
 
-        P(0, 0) -= K_0 * y
-        P(0, 1) -= K_0 * z
-        P(1, 0) -= K_1 * y
-        P(1, 1) -= K_1 * z
+        P(0, 0) -= K_0 * CP_0
+        P(0, 1) -= K_0 * CP_1
+        P(1, 0) -= K_1 * CP_0
+        P(1, 1) -= K_1 * CP_1
 
         'angle
         angle += K_0 * err 'Kalman filtered angle
