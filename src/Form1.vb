@@ -31,7 +31,7 @@ Public Class Form1
         Dim simnoise As Integer
         Dim noiseNum As Integer
         Dim noiseHiVar As Integer
-        Dim summap As Integer
+        Dim maSum As Integer
         Dim T As Integer
         Dim avg As Single
         Dim avgdiff As Integer
@@ -60,16 +60,16 @@ Public Class Form1
         sliderNoisyInput.Value = noiseHiVar
 
         'FIFO
-        summap = noiseHiVar
+        maSum = noiseHiVar
         ' Shifts the window down one slot while summing the 19 kept values, and the newest goes
         ' into slot 19. Until 20 ticks have run, the zeros set in Form1_Load pull the average low.
         For T = 0 To 18
             MA(T) = MA(T + 1)
-            summap += MA(T)
+            maSum += MA(T)
         Next
         MA(19) = noiseHiVar
 
-        avg = summap / 20
+        avg = maSum / 20
 
         If avg < 0 Then avg = 0
         If avg > 1000 Then avg = 1000
