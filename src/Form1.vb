@@ -30,7 +30,7 @@ Public Class Form1
         Dim simscale As Single
         Dim simnoise As Integer
         Dim noiseNum As Integer
-        Dim noiseHiVar As Integer
+        Dim noisyInput As Integer
         Dim maSum As Integer
         Dim T As Integer
         Dim avg As Single
@@ -50,24 +50,24 @@ Public Class Form1
         noiseNum = oRand.Next(0, simnoise)
         ' Noise is centered: with noise 25, noiseNum is 0..24, so the offset is -12.5..11.5. Scale
         ' 0..100 gives a factor of 1.0..2.0, so input 500 at scale 50 gives 750 before bias.
-        noiseHiVar = CInt((inputVal * simscale) + simbias + noiseNum - (simnoise / 2))
+        noisyInput = CInt((inputVal * simscale) + simbias + noiseNum - (simnoise / 2))
 
         ' Clamp to the slider's 0..1000 range, because TrackBar.Value throws outside
         ' Minimum..Maximum.
-        If noiseHiVar < 0 Then noiseHiVar = 0
-        If noiseHiVar > 1000 Then noiseHiVar = 1000
+        If noisyInput < 0 Then noisyInput = 0
+        If noisyInput > 1000 Then noisyInput = 1000
 
-        sliderNoisyInput.Value = noiseHiVar
+        sliderNoisyInput.Value = noisyInput
 
         'FIFO
-        maSum = noiseHiVar
+        maSum = noisyInput
         ' Shifts the window down one slot while summing the 19 kept values, and the newest goes
         ' into slot 19. Until 20 ticks have run, the zeros set in Form1_Load pull the average low.
         For T = 0 To 18
             MA(T) = MA(T + 1)
             maSum += MA(T)
         Next
-        MA(19) = noiseHiVar
+        MA(19) = noisyInput
 
         avg = maSum / 20
 
@@ -82,8 +82,8 @@ Public Class Form1
         sliderAvgDiff.Value = avgdiff
 
         ' Predict before correcting, since Kalman_Update reads the predicted angle and P.
-        State_Update(noiseHiVar)
-        Kalman_Update(noiseHiVar)
+        State_Update(noisyInput)
+        Kalman_Update(noisyInput)
         disp = angle
 
         If disp < 0 Then disp = 0
